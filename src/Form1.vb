@@ -15,6 +15,7 @@ Public Class Form1
             Dim lok As Boolean
 
             Dim customerService As New ws.wsCustomer()
+            customerService.Url = System.Configuration.ConfigurationManager.AppSettings("wsCustomerUrl")
 
             lok = customerService.CustomerCandUpgrade(1)
 

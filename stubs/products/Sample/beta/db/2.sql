@@ -1,0 +1,1 @@
+-- Placeholder beta database script, version 2

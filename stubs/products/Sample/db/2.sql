@@ -1,0 +1,1 @@
+-- Placeholder database script, version 2
