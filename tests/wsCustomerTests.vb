@@ -37,6 +37,8 @@ Public Class wsCustomerTests
         Assert.Equal(CInt(owner), c.CheckCustomerLogin(name, "any"))
         Assert.False(c.UpdateCustomerID(c.GenerateNewCustomerId().ToString(), name))
         Assert.Equal(0, c.CheckCustomerLogin(Guid.NewGuid().ToString(), "any"))
+        ' Names and passwords go only to an encrypted endpoint by default.
+        Assert.Equal("https", New Uri(New wsCustomer().Url).Scheme)
     End Sub
 
     <Fact>

@@ -23,7 +23,7 @@ Namespace ws
         ''' </summary>
         Public Sub New()
             MyBase.New
-            Me.Url = "http://203.0.113.10/DisSales/ws/wsCustomer.asmx"
+            Me.Url = "https://203.0.113.10/DisSales/ws/wsCustomer.asmx"
         End Sub
         
         ''' <summary>
